@@ -9,7 +9,7 @@ Public Class Form1
     ' ライセンス有効期間（開始年月日から） のマイナス日数
     Private ExpireTrial As Integer = -14
 
-    Dim ToDo() As CToDo
+    Friend ToDo() As CToDo
 
 
 #Region "Form 配置"
