@@ -494,6 +494,10 @@ Public Class Form1
         Form1_MouseMove(sender, e)
     End Sub
 
+    Private Sub lblAlert_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblAlert.MouseUp
+        Form1_MouseUp(sender, e)
+    End Sub
+
     Private Function MyWidth() As Integer
         btnPlusMinus.Left = btnSetAlerm.Left + btnSetAlerm.Width
         Zzz.Left = btnPlusMinus.Left + btnPlusMinus.Width

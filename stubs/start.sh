@@ -19,6 +19,8 @@ if [ "$1" = test ]; then
     export DOTNET_CLI_HOME="$HOME" NUGET_PACKAGES="${NUGET_PACKAGES:-$HOME/.nuget/packages}"
     HOME=$(mktemp -d)
     export HOME MONO_REGISTRY_PATH="$HOME/registry"
+    # a window manager, as on a desktop, so that the bar can be minimized
+    openbox >/dev/null 2>&1 &
 fi
 # Windows has the key CurrentVersion\Run for the machine and for each user; Mono's registry doesn't.
 mkdir -p "${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/microsoft/windows/currentversion/run" \

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 Public Class BarTests
@@ -16,6 +17,48 @@ Public Class BarTests
                    Assert.Contains(data.Setting1st, Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("galravel"))
                    Assert.False(data.EndTrial)
                End Sub)
+    End Sub
+
+    <Fact>
+    Sub ClosingNeedsTheAdminPassword()
+        Ui.Run(Sub()
+                   Settings.Password = "pw"
+                   Dim bar As Form1 = StartBar()
+                   Answer(Of LoginForm)(Sub(f)
+                                            f.PasswordTextBox.Text = "wrong"
+                                            f.OK_Button.PerformClick()
+                                        End Sub)
+                   bar.Close()
+                   Assert.True(bar.Visible)
+                   Answer(Of LoginForm)(Sub(f)
+                                            f.PasswordTextBox.Text = "pw"
+                                            f.OK_Button.PerformClick()
+                                        End Sub)
+                   bar.Close()
+                   Assert.True(bar.IsDisposed)
+               End Sub)
+    End Sub
+
+    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
+    <Fact>
+    Sub DraggingKeepsThePlaceAndADoubleClickMinimizes()
+        Dim place As Point
+        Ui.Run(Sub()
+                   Dim bar As Form1 = StartBar()
+                   Dim start As Point = bar.Location
+                   Raise(bar.lblAlert, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                   Raise(bar.lblAlert, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 35, 25, 0))
+                   Raise(bar.lblAlert, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 35, 25, 0))
+                   place = bar.Location
+                   Assert.Equal(New Point(start.X + 30, start.Y + 20), place)
+                   Raise(bar.lblAlert, "OnDoubleClick", EventArgs.Empty)
+                   Assert.True(WaitFor(Function() bar.WindowState = FormWindowState.Minimized, 5))
+               End Sub)
+        Settings.Reload()
+        Ui.Run(Sub() Assert.Equal(place, StartBar().Location))
     End Sub
 
 End Class

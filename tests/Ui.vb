@@ -70,17 +70,17 @@ Module Ui
         Return CStr(field.GetValue(f))
     End Function
 
-    ' Each modal form is answered once; a message box that no answer fits is noted in Boxes and closed.
+    ' Each modal form is answered once; each message box is noted in Boxes, and closed when no answer fits.
     Private ReadOnly seen As New HashSet(Of Form)
     Private Sub AnswerOpenForms(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse Not f.Modal OrElse seen.Contains(f) Then Continue For
             seen.Add(f)
             Dim a As Func(Of Form, Boolean) = answers.FirstOrDefault(Function(x) x(f))
+            If BoxText(f) <> "" Then Boxes.Add(BoxText(f))
             If a IsNot Nothing Then
                 answers.Remove(a)
             ElseIf BoxText(f) <> "" Then
-                Boxes.Add(BoxText(f))
                 f.DialogResult = DialogResult.Cancel
             End If
         Next
@@ -102,6 +102,7 @@ Module Ui
         For d As Integer = 0 To 99
             Settings("ToDo" & d.ToString("00")) = If(d = 0, "False,False,,,,,,メモ", "")
         Next
+        Settings.Save()
         Answer("すべてのユーザで自動起動", DialogResult.Yes)
         Bar.Show()
         WaitFor(Function() Bar.Visible)
