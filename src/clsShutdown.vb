@@ -29,7 +29,7 @@ Public Class clsShutdown
     (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Boolean
 
     Private Declare Ansi Function LookupPrivilegeValue Lib "advapi32.dll" Alias "LookupPrivilegeValueA" _
-    (ByVal lpSystemName As String, ByVal lpName As String, ByRef lpLuid As Long) As Boolean
+    (ByVal lpSystemName As IntPtr, ByVal lpName As String, ByRef lpLuid As Long) As Boolean
 
     Private Declare Function AdjustTokenPrivileges Lib "advapi32.dll" _
     (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Boolean, ByRef NewState As TOKEN_PRIVILEGES, _
@@ -42,7 +42,7 @@ Public Class clsShutdown
         OpenProcessToken(Process.GetCurrentProcess.Handle, TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY, token)
         tp.PrivilegeCount = 1
         tp.Attributes = SE_PRIVILEGE_ENABLED
-        LookupPrivilegeValue(Nothing, SE_SHUTDOWN_NAME, tp.Luid)
+        LookupPrivilegeValue(IntPtr.Zero, SE_SHUTDOWN_NAME, tp.Luid)
         AdjustTokenPrivileges(token, False, tp, 0, IntPtr.Zero, IntPtr.Zero)
     End Sub
 

@@ -1,0 +1,65 @@
+Imports System.Text.RegularExpressions
+
+Public Class AlertTests
+
+    Private Function Popup(ByVal text As String) As AlermMsg
+        Return Application.OpenForms.OfType(Of AlermMsg).FirstOrDefault(Function(m) m.lblMsg.Text = text)
+    End Function
+
+    <Fact>
+    Sub QuickAlarmCountsDownAndPopsUpAtZero()
+        Ui.Run(Sub()
+                   Dim bar As Form1 = StartBar()
+                   Answer(Of dlgAlert)(Sub(d)
+                                           d.txtAlert.Text = "お茶"
+                                           d.Cancel_Button.PerformClick()
+                                       End Sub)
+                   bar.btnSetAlerm.PerformClick()
+                   Answer(Of dlgAlert)(Sub(d)
+                                           d.txtAlert.Text = ""
+                                           d.OK_Button.PerformClick()
+                                       End Sub)
+                   bar.btnSetAlerm.PerformClick()
+                   Assert.True(WaitFor(Function() Regex.IsMatch(bar.lblAlert.Text, "^\d\d:\d\d'\d\d$"), 15), bar.lblAlert.Text)
+
+                   Answer(Of dlgAlert)(Sub(d)
+                                           d.txtAlert.Text = "お茶"
+                                           d.nudRemain.Value = 1
+                                           d.OK_Button.PerformClick()
+                                       End Sub)
+                   bar.btnSetAlerm.PerformClick()
+                   Assert.Equal("あと 1 分で お茶 です。", bar.lblAlert.Text)
+                   Assert.True(WaitFor(Function() Popup("ただいま お茶 の時間 です。") IsNot Nothing, 90))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub TryShowsThePopupAtOnceAndTheSoundsNameFitsTheCheckBox()
+        Ui.Run(Sub()
+                   Dim bar As Form1 = StartBar()
+                   Dim shown As String = ""
+                   Dim caption As String = ""
+                   Answer(Of AlermMsg)(Sub(m)
+                                           shown = m.lblMsg.Text
+                                           m.Close()
+                                       End Sub)
+                   Answer(Of dlgAlert)(Sub(d)
+                                           caption = d.chkAlermSound.Text
+                                           d.txtAlert.Text = "お茶"
+                                           d.TestNow.PerformClick()
+                                           d.Cancel_Button.PerformClick()
+                                       End Sub)
+                   data.AlermSound = "/media/" & New String("a"c, 30) & ".wav"
+                   bar.btnSetAlerm.PerformClick()
+                   Assert.Equal("ただいま お茶 の時間 です。", shown)
+                   Assert.Equal(New String("a"c, 19) & "... で知らせる", caption)
+
+                   Dim dlg As New dlgAlert
+                   dlg.lblAlermSound.Text = "/media/chimes.wav"
+                   dlg.Show()
+                   Assert.Equal("chimes で知らせる", dlg.chkAlermSound.Text)
+               End Sub)
+        data.AlermSound = ""
+    End Sub
+
+End Class
