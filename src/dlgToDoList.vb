@@ -54,7 +54,7 @@ Public Class dlgToDoList
         dlg.lblIndex.Text = row.Index
         dlg.txtToDo.Text = CStr(row.Cells(colToDo.Index).Value)
         dlg.txtRun.Text = t.run
-        ' パスを先に入れておけば、チェックしてもファイル選択を求めない
+        ' パスを先に入れる。パスがあれば、チェックしてもファイル選択を求めない
         dlg.lblAlermSound.Text = t.notice
         dlg.chkAlermSound.Checked = t.notice_enable
         If DialogResult.OK = dlg.ShowDialog(Me) Then

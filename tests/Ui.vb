@@ -77,10 +77,11 @@ Module Ui
             If Not f.Visible OrElse Not f.Modal OrElse seen.Contains(f) Then Continue For
             seen.Add(f)
             Dim a As Func(Of Form, Boolean) = answers.FirstOrDefault(Function(x) x(f))
-            If BoxText(f) <> "" Then Boxes.Add(BoxText(f))
+            Dim text As String = BoxText(f)
+            If text <> "" Then Boxes.Add(text)
             If a IsNot Nothing Then
                 answers.Remove(a)
-            ElseIf BoxText(f) <> "" Then
+            ElseIf text <> "" Then
                 f.DialogResult = DialogResult.Cancel
             End If
         Next
