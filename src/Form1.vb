@@ -10,6 +10,8 @@ Public Class Form1
     Private ExpireTrial As Integer = -14
 
     Friend ToDo() As CToDo
+    ' ToDo(i) を読み込んだ設定 ToDo00 .. ToDo99 の番号
+    Private ToDoSlot() As Integer
 
 
 #Region "Form 配置"
@@ -889,6 +891,7 @@ Public Class Form1
             End If
 
         End If
+        dlg.Dispose()
 
     End Sub
 
@@ -1202,6 +1205,7 @@ Public Class Form1
         Dim i As Integer = 0
 
         ReDim ToDo(0)
+        ReDim ToDoSlot(0)
 
         For d = 0 To 99
             Try
@@ -1215,6 +1219,8 @@ Public Class Form1
                 part = one.Split(",")
                 If ToDoColumnsMIN <= part.Length And part.Length <= ToDoColumnsMAX Then
                     ReDim Preserve ToDo(i)
+                    ReDim Preserve ToDoSlot(i)
+                    ToDoSlot(i) = d
                     Select Case part.Length
                         Case 10
                             ToDo(i) = New CToDo(part(0), part(1), part(2), part(3), part(4), part(5), part(6), part(7).Replace("&#44;", ","), part(8).Replace("&#44;", ","), part(9).Replace("&#44;", ","), True)
@@ -1369,7 +1375,7 @@ Public Class Form1
                         notice = ""
                         Try
                             notice = ToDo(d).enable & "," & ToDo(d).repeat & "," & ToDo(d).month & "," & ToDo(d).day & "," & ToDo(d).weekday & "," & ToDo(d).hour & "," & ToDo(d).minutes & "," & ToDo(d).todo.Replace(",", "&#44;") & "," & ToDo(d).notice.Replace(",", "&#44;") & "," & ToDo(d).run.Replace(",", "&#44;") & "," & ToDo(d).notice_enable
-                            My.Settings("ToDo" & d.ToString("00")) = notice
+                            My.Settings("ToDo" & ToDoSlot(d).ToString("00")) = notice
                         Catch ex As Exception
                             DebugMsgBox("Form1.CheckToDo i=" & d & " one=" & notice & " ", ex)
                             Exit Sub

@@ -57,6 +57,7 @@ Public Class clsMMCI
                 Case "parked" : Status = PlayerState.parked
                 Case "recording" : Status = PlayerState.recording
                 Case "seeking" : Status = PlayerState.seeking
+                Case Else : Status = PlayerState.notready
             End Select
         End Get
     End Property
@@ -125,7 +126,7 @@ Public Class clsMMCI
         End If
         ' Positions and lengths reported after this, and the "from" value in Play, use this time
         ' format.
-        mciCmd("set " & DeviceName & " time format msf", s)
+        mciCmd("set " & DeviceName & " time format milliseconds", s)
         Dim fileLen As Long
         fileLen = GetLength()
         ' A zero or unreadable length leaves the previous FileLength in place.

@@ -129,7 +129,7 @@ Public Class dlgAlert
     Private Sub chkAlermSound_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles chkAlermSound.DragDrop
         If e.Data.GetDataPresent("UniformResourceLocator") Then
             ' ドロップされたデータ (URL文字列) を取り出し
-            Me.lblAlermSound.Text = e.Data.GetData(DataFormats.Text).ToString
+            Me.lblAlermSound.Text = CStr(e.Data.GetData(DataFormats.Text))
         ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' FileDrop gives an array of paths, and only the first dropped file is used.
             Me.lblAlermSound.Text = e.Data.GetData(DataFormats.FileDrop)(0)
@@ -155,7 +155,6 @@ Public Class dlgAlert
                 If Me.chkAlermSound.Checked = True And Me.lblAlermSound.Text.Length <> 0 Then .lblNotice.Text = Me.lblAlermSound.Text
                 .Timer1.Interval = 20000 ' 20秒
                 .Timer1.Start()
-                SubForm.ShowDialog(Me)
 
                 Dim X As Integer = System.Windows.Forms.Cursor.Position.X - .Width
                 Dim Y As Integer = System.Windows.Forms.Cursor.Position.Y - (.Height * screenTop) - screenTop
@@ -168,6 +167,9 @@ Public Class dlgAlert
                     Y = Screen.PrimaryScreen.Bounds.Height - .Height
                 End If
                 Call .SetBounds(X, Y, 0, 0, System.Windows.Forms.BoundsSpecified.Location)
+                .StartPosition = FormStartPosition.Manual
+                SubForm.ShowDialog(Me)
+                SubForm.Dispose()
             End With
 
         Catch ex As Exception

@@ -98,6 +98,7 @@ Public Class dlgOption
             WhenTimeOut.Enabled = mkCanChange
         End If
         Me.Height = FullHeight
+        lf.Dispose()
     End Sub
 
     Private Sub btnRegist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegist.Click
@@ -186,7 +187,7 @@ Public Class dlgOption
 
     Private Sub chkAlermSound_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles chkAlermSound.DragDrop
         If e.Data.GetDataPresent("UniformResourceLocator") Then
-            lblAlermSound.Text = e.Data.GetData(DataFormats.Text).ToString()
+            lblAlermSound.Text = CStr(e.Data.GetData(DataFormats.Text))
         ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Only the first dropped file is used.
             lblAlermSound.Text = e.Data.GetData(DataFormats.FileDrop)(0)

@@ -131,7 +131,7 @@ Public Class dlgToDoDetail
         'ファイルがドロップされたとき
         If e.Data.GetDataPresent("UniformResourceLocator") Then
             ' The link itself is read from the Text format.
-            Me.lblAlermSound.Text = e.Data.GetData(DataFormats.Text).ToString
+            Me.lblAlermSound.Text = CStr(e.Data.GetData(DataFormats.Text))
         ElseIf e.Data.GetDataPresent(DataFormats.FileDrop) Then
             'ドロップされたすべてのファイル名を取得
             Me.lblAlermSound.Text = e.Data.GetData(DataFormats.FileDrop)(0) '(ファイル名)
@@ -165,7 +165,6 @@ Public Class dlgToDoDetail
                 ' 20000 ms is 20 seconds on the popup's timer.
                 frm.Timer1.Interval = 20000
                 frm.Timer1.Start()
-                frm.ShowDialog(Me)
 
                 Dim intX As Integer
                 Dim intY As Integer
@@ -188,6 +187,9 @@ Public Class dlgToDoDetail
                 End If
 
                 .SetBounds(intX, intY, 0, 0, BoundsSpecified.Location)
+                .StartPosition = FormStartPosition.Manual
+                frm.ShowDialog(Me)
+                frm.Dispose()
             End With
         Catch ex As Exception
             DebugMsgBox("TimeHasCome " & ex.Message, Nothing)

@@ -34,13 +34,16 @@ Public Class AlertTests
     End Sub
 
     <Fact>
-    Sub TryShowsThePopupAtOnceAndTheSoundsNameFitsTheCheckBox()
+    Sub TryShowsThePopupAtOnceByTheCursorAndTheSoundsNameFitsTheCheckBox()
         Ui.Run(Sub()
                    Dim bar As Form1 = StartBar()
                    Dim shown As String = ""
                    Dim caption As String = ""
+                   Dim place As Point
+                   Cursor.Position = New Point(400, 100)
                    Answer(Of AlermMsg)(Sub(m)
                                            shown = m.lblMsg.Text
+                                           place = New Point(m.Right, m.Top)
                                            m.Close()
                                        End Sub)
                    Answer(Of dlgAlert)(Sub(d)
@@ -52,6 +55,8 @@ Public Class AlertTests
                    data.AlermSound = "/media/" & New String("a"c, 30) & ".wav"
                    bar.btnSetAlerm.PerformClick()
                    Assert.Equal("ただいま お茶 の時間 です。", shown)
+                   Assert.Equal(Cursor.Position.X, place.X)
+                   Assert.InRange(place.Y, Cursor.Position.Y, Cursor.Position.Y + 300)
                    Assert.Equal(New String("a"c, 19) & "... で知らせる", caption)
 
                    Dim dlg As New dlgAlert

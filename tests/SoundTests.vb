@@ -30,6 +30,7 @@ Public Class SoundTests
                    Assert.True(WaitFor(Function() m.Timer1.Interval = 3000, 2))
                    Assert.False(WaitFor(Function() m.IsDisposed, 2))
                    Assert.True(WaitFor(Function() m.IsDisposed, 3))
+                   Assert.NotEqual(clsMMCI.PlayerState.Playing, data.ObjMMC.Status)
                End Sub)
     End Sub
 

@@ -40,6 +40,24 @@ Public Class ToDoListTests
     End Sub
 
     <Fact>
+    Sub APastOneOffIsUntickedInItsOwnSlot()
+        Ui.Run(Sub()
+                   StartBar()
+                   Settings.ToDo00 = ""
+                   Settings.ToDo01 = "False,False,,,,,,メモ"
+                   Settings.ToDo02 = "True,False,,,,00,00,過ぎた"
+                   Answer(Of dlgAlert)(Sub(d)
+                                           d.txtAlert.Text = ""
+                                           d.OK_Button.PerformClick()
+                                       End Sub)
+                   Bar.btnSetAlerm.PerformClick()
+                   Assert.Equal("", Settings.ToDo00)
+                   Assert.Equal("False,False,,,,,,メモ", Settings.ToDo01)
+                   Assert.Equal("False,False,,,,00,00,過ぎた,,,True", Settings.ToDo02)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub CancelWritesNothing()
         Ui.Run(Sub()
                    StartBar()
