@@ -24,16 +24,10 @@ Public Class BarTests
         Ui.Run(Sub()
                    Settings.Password = "pw"
                    Dim bar As Form1 = StartBar()
-                   Answer(Of LoginForm)(Sub(f)
-                                            f.PasswordTextBox.Text = "wrong"
-                                            f.OK_Button.PerformClick()
-                                        End Sub)
+                   Login("wrong")
                    bar.Close()
                    Assert.True(bar.Visible)
-                   Answer(Of LoginForm)(Sub(f)
-                                            f.PasswordTextBox.Text = "pw"
-                                            f.OK_Button.PerformClick()
-                                        End Sub)
+                   Login("pw")
                    bar.Close()
                    Assert.True(bar.IsDisposed)
                End Sub)

@@ -1,12 +1,5 @@
 Public Class BreakTests
 
-    Private Sub Login(ByVal password As String)
-        Answer(Of LoginForm)(Sub(f)
-                                 f.PasswordTextBox.Text = password
-                                 f.OK_Button.PerformClick()
-                             End Sub)
-    End Sub
-
     <Fact>
     Sub BreakNowComesAndGoesBackAndTheAdminSettingsAreKept()
         Ui.Run(Sub()

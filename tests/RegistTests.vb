@@ -7,10 +7,7 @@ Public Class RegistTests
                    Dim bar As Form1 = StartBar()
                    Dim before As String = ""
                    Answer(Of dlgOption)(Sub(d)
-                                            Answer(Of LoginForm)(Sub(f)
-                                                                     f.PasswordTextBox.Text = "pw"
-                                                                     f.OK_Button.PerformClick()
-                                                                 End Sub)
+                                            Login("pw")
                                             d.Button1.PerformClick()
                                             before = d.btnRegist.Text
                                             Answer(Of dlgRegist)(Sub(r)

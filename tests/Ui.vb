@@ -64,6 +64,14 @@ Module Ui
                     End Function)
     End Sub
 
+    ' Answers the next LoginForm with password and OK.
+    Public Sub Login(ByVal password As String)
+        Answer(Of LoginForm)(Sub(f)
+                                 f.PasswordTextBox.Text = password
+                                 f.OK_Button.PerformClick()
+                             End Sub)
+    End Sub
+
     Private Function BoxText(ByVal f As Form) As String
         Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If field Is Nothing Then Return ""
