@@ -2,9 +2,9 @@ Public Class clsMMCI
     Private WaveFileName As String = ""
     Private DeviceName As String = "x1"
     Private FileLength As Long
-    Private Const l_command As Integer = 512
+    Private Const l_reply As Integer = 512
     Private Const l_error As Integer = 256
-    Private command As String = Space(l_command)
+    Private reply As String = Space(l_reply)
     Private errmes As String = Space(l_error)
 
 
@@ -76,7 +76,7 @@ Public Class clsMMCI
             Dim ret As Integer
             ' The reply buffer and the error buffer are fields reused by every call, so concurrent
             ' calls on one instance overwrite each other's text.
-            ret = mciSendString(mcicommand, command, l_command, 0)
+            ret = mciSendString(mcicommand, reply, l_reply, 0)
             If ret <> 0 Then
                 ' mciGetErrorString returns 0 when it cannot describe the code, so the fixed text
                 ' is used instead.
@@ -90,7 +90,7 @@ Public Class clsMMCI
                 ' The nonzero MCI error code is returned; -1 is kept for an empty command.
                 mciCmd = ret
             Else
-                retStr = Mid(command, 1, Math.Max(InStr(command, vbNullChar) - 1, 0))
+                retStr = Mid(reply, 1, Math.Max(InStr(reply, vbNullChar) - 1, 0))
                 mciCmd = 0
             End If
         Else
@@ -130,7 +130,7 @@ Public Class clsMMCI
         Dim fileLen As Long
         fileLen = GetLength()
         ' A zero or unreadable length leaves the previous FileLength in place.
-        If Not (fileLen <= 0) Then
+        If fileLen > 0 Then
             FileLength = fileLen
         End If
         Return 0
@@ -220,15 +220,14 @@ Public Class clsMMCI
 
 
     ''' <summary>
-    ''' The constants are 3,600,000, 60,000, 1,000 and 100 milliseconds. For example, 3,725,400
-    ''' gives "01:02:05.4". Only tenths of a second are shown.
+    ''' For example, 3,725,400 milliseconds gives "01:02:05.4". Only tenths of a second are shown.
     ''' </summary>
     Function cnvHMS(ByVal milliseconds As Long) As String
         Dim hour, min, sec, msec As Integer
-        hour = milliseconds \ &H36EE80
-        min = (milliseconds - (hour * &H36EE80)) \ &HEA60
-        sec = (milliseconds - (hour * &H36EE80) - (min * &HEA60)) \ &H3E8
-        msec = (milliseconds Mod &H3E8) \ &H64
+        hour = milliseconds \ 3600000
+        min = (milliseconds - (hour * 3600000)) \ 60000
+        sec = (milliseconds - (hour * 3600000) - (min * 60000)) \ 1000
+        msec = (milliseconds Mod 1000) \ 100
         cnvHMS = Format(hour, "00") & ":" & Format(min, "00") & ":" & _
                  Format(sec, "00") & "." & Format(msec, "0")
     End Function
