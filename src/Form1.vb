@@ -468,7 +468,6 @@ Public Class Form1
 
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If (e.Button And System.Windows.Forms.MouseButtons.Left) = System.Windows.Forms.MouseButtons.Left Then
-            Dim d As Rectangle = Screen.PrimaryScreen.Bounds
             Me.Left = Me.Left + e.X - Form_X
             Me.Top = Me.Top + e.Y - Form_Y
 
@@ -996,7 +995,7 @@ Public Class Form1
 
 #End Region
 
-#Region "しばらく製鉄所"
+#Region "しばらくやすみ"
 
         LockRemainCountDown = LockRemainCountDown - 1
         If 0 <= LockRemainCountDown And LockRemainCountDown <= VisualLimit Then
@@ -1636,16 +1635,11 @@ Public Class Form1
 
         If CloseReason.WindowsShutDown <> e.CloseReason Then
 
-            Dim m As Boolean
-
-            Dim hoge As New LoginForm
-            hoge.Text = "管理パスワード入力"
-            hoge.UsernameTextBox.Text = My.User.Name
-            hoge.ShowDialog(Me)
-            m = False
-            If Passwd = hoge.PasswordTextBox.Text Then
-                m = True
-            Else
+            Dim lf As New LoginForm
+            lf.Text = "管理パスワード入力"
+            lf.UsernameTextBox.Text = My.User.Name
+            lf.ShowDialog(Me)
+            If Passwd <> lf.PasswordTextBox.Text Then
                 e.Cancel = True
                 Exit Sub
             End If
