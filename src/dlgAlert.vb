@@ -51,7 +51,7 @@ Public Class dlgAlert
         Postfix.Focus()
     End Sub
 
-    Private Sub chkAlermSound_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAlermSound.CheckedChanged
+    Private Sub chkAlermSound_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAlermSound.CheckedChanged
         '「音で知らせる」がチェックされて、サウンドファイルのフルパス名がセットされていなければ、ファイル選択ダイアログを実行
         If chkAlermSound.Checked And Me.lblAlermSound.Text.Length = 0 Then Call SelectFile()
     End Sub
@@ -143,7 +143,7 @@ Public Class dlgAlert
     ' 確認のための今すぐアラームを起動
     Private Sub TestNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestNow.Click
         Dim SubForm As AlermMsg
-        Dim screenTop As Integer = -2
+        Dim index As Integer = -2
         SubForm = New AlermMsg
         Try
             With SubForm
@@ -157,7 +157,7 @@ Public Class dlgAlert
                 .Timer1.Start()
 
                 Dim X As Integer = System.Windows.Forms.Cursor.Position.X - .Width
-                Dim Y As Integer = System.Windows.Forms.Cursor.Position.Y - (.Height * screenTop) - screenTop
+                Dim Y As Integer = System.Windows.Forms.Cursor.Position.Y - (.Height * index) - index
                 If X < 0 Then X = 0
                 If Y < 0 Then Y = 0
                 If X + .Width > Screen.PrimaryScreen.Bounds.Width Then

@@ -37,7 +37,7 @@ Public Class dlgOption
         Prefix.Focus()
     End Sub
 
-    Private Sub Postfix_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Postfix.DoubleClick
+    Private Sub Postfix_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Postfix.DoubleClick
         Postfix.ReadOnly = False
         Postfix.Focus()
 

@@ -99,7 +99,7 @@ Public Class dlgToDoDetail
         Me.btnSelectFile.Left = Me.chkAlermSound.Left + Me.chkAlermSound.Width
     End Sub
 
-    Private Sub chkAlermSound_CheckStateChanged(sender As System.Object, e As System.EventArgs) Handles chkAlermSound.CheckedChanged
+    Private Sub chkAlermSound_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkAlermSound.CheckedChanged
         ' Only a tick with no sound chosen asks for one; unticking keeps the stored path.
         If Me.chkAlermSound.Checked AndAlso Me.lblAlermSound.Text.Length = 0 Then
             If data.AlermSound.Length <> 0 Then
@@ -151,7 +151,6 @@ Public Class dlgToDoDetail
                 .lblNotice.Text = ""
                 .lblRun.Text = ""
                 .BackColor = bgColorActive
-                .lblMsg.Text = Me.txtToDo.Text
                 .lblMsg.Text = "ただいま " & Me.txtToDo.Text & " の時間 " & data.Postfix
                 If Me.chkAlermSound.Checked Then
                     ' If the box is ticked with no path, the popup falls back to data.AlermSound.
